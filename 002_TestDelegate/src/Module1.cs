@@ -1,0 +1,41 @@
+using System;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using System.Windows.Forms;
+
+namespace TestDelegate {
+    [StandardModule()]
+    internal sealed class Module1 {
+        public delegate void Log(string Message);
+
+        [STAThread()]
+        public static void Main()
+        {
+            Console.WriteLine("Start Work 1");
+            Work(LogConsole);
+            Console.WriteLine("Work end Press Key");
+            Console.ReadLine();
+            Console.WriteLine("Start Work 2");
+            Work(LogMsgBox);
+            Console.WriteLine("Work end Press Key");
+            Console.ReadLine();
+        }
+        public static void Work(Log LogC)
+        {
+            LogC("Start Work");
+            for (int a = 0, loopTo = 4; a <= loopTo; a++)
+            {
+                LogC("Step" + a);
+            }
+            LogC("End Work");
+        }
+        public static void LogConsole(string Message)
+        {
+            Console.WriteLine(Message);
+        }
+        public static void LogMsgBox(string Message)
+        {
+            MessageBox.Show(Message);
+        }
+    }
+}

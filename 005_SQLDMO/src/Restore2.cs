@@ -1,0 +1,177 @@
+#pragma warning disable
+using System;
+using System.Collections;
+using System.Runtime.InteropServices;
+
+namespace SQLDMO
+{
+
+	/// <summary>
+	/// Managed wrapper class for SQLDMO.Restore2.
+	///		Event support uses the ConnectionPointContainer mechanism.
+	/// </summary>
+	[ClassInterface(ClassInterfaceType.None)]
+	[Guid("100232C1-E260-11CF-AE68-00AA004A34D5")]
+	public class Restore2 : SQLDMO.__Restore2, RestoreSink_Event
+	{
+		/// <summary>
+		/// The list and the connection point below are shared by all three events, so they are
+		/// created together on the first add and cleared together on the last remove.
+		/// </summary>
+		private ArrayList m_aRestoreSinkHelpers; // storage for event information
+		private UCOMIConnectionPoint m_RestoreSinkCP; // reference to IConnectionPoint for sink type
+
+		/// <summary>
+		/// Called only while m_RestoreSinkCP is null, so the lookup happens once per run of
+		/// subscriptions.
+		/// </summary>
+		private void InitRestoreSink()
+		{
+			UCOMIConnectionPoint tmpConnectionPoint = null;
+			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer) this; 
+			// Identifies the outgoing interface whose connection point is looked up.
+			Guid tmpGuid = new System.Guid(new byte[]{0x6,0x32,0x2,0x10,0x60,0xE2,0xCF,0x11,0xAE,0x68,0x0,0xAA,0x0,0x4A,0x34,0xD5});
+			cpc.FindConnectionPoint( ref tmpGuid, out tmpConnectionPoint);
+			this.m_RestoreSinkCP = (UCOMIConnectionPoint) tmpConnectionPoint;
+			this.m_aRestoreSinkHelpers = new ArrayList();
+		}
+		public override event RestoreSink_CompleteEventHandler Complete 
+		{
+			add 
+			{
+				// lock (this) serialises every add and remove, since all events touch the same
+				// list and connection point.
+				lock (this)
+				{
+					if (this.m_RestoreSinkCP == null) this.InitRestoreSink();
+					RestoreSink_SinkHelper tmpSinkHelper = new RestoreSink_SinkHelper();
+					int tmpCookie = 0;
+					// Each handler gets its own sink helper and its own Advise call, so two
+					// handlers mean two separate callbacks.
+					this.m_RestoreSinkCP.Advise(tmpSinkHelper, out tmpCookie);
+					// Unadvise needs this cookie later to detach exactly this helper.
+					tmpSinkHelper.m_dwCookie = tmpCookie;
+					tmpSinkHelper.m_CompleteDelegate = value;
+					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+				}
+			}
+			remove 
+			{
+				lock (this)
+				{
+					// Count is read before RemoveAt, so nCount == 1 below means the list has just
+					// become empty.
+					int nCount = this.m_aRestoreSinkHelpers.Count;
+					for (int nIndex=0; nIndex < nCount; nIndex++)
+					{
+						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];
+						// Only a helper holding this event's delegate can match. A handler added
+						// twice is removed once per call.
+						if ((tmpSinkHelper.m_CompleteDelegate != null) && (tmpSinkHelper.m_CompleteDelegate.Equals(value)))
+						{
+							this.m_aRestoreSinkHelpers.RemoveAt(nIndex);
+							this.m_RestoreSinkCP.Unadvise(tmpSinkHelper.m_dwCookie);
+							// With the list empty, the connection point is dropped so the next add
+							// calls InitRestoreSink again.
+							if (nCount == 1)
+							{
+								this.m_RestoreSinkCP = null;
+								this.m_aRestoreSinkHelpers = null;
+							}
+							// Stops at the first match, because the list has shrunk and nCount no
+							// longer bounds it.
+							break;
+						}
+					}
+				}
+			}
+		}
+		public override event RestoreSink_NextMediaEventHandler NextMedia 
+		{
+			add 
+			{
+				lock (this)
+				{
+					if (this.m_RestoreSinkCP == null) this.InitRestoreSink();
+					RestoreSink_SinkHelper tmpSinkHelper = new RestoreSink_SinkHelper();
+					int tmpCookie = 0;
+					this.m_RestoreSinkCP.Advise(tmpSinkHelper, out tmpCookie);
+					tmpSinkHelper.m_dwCookie = tmpCookie;
+					tmpSinkHelper.m_NextMediaDelegate = value;
+					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+				}
+			}
+			remove 
+			{
+				lock (this)
+				{
+					int nCount = this.m_aRestoreSinkHelpers.Count;
+					for (int nIndex=0; nIndex < nCount; nIndex++)
+					{
+						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];
+						if ((tmpSinkHelper.m_NextMediaDelegate != null) && (tmpSinkHelper.m_NextMediaDelegate.Equals(value)))
+						{
+							this.m_aRestoreSinkHelpers.RemoveAt(nIndex);
+							this.m_RestoreSinkCP.Unadvise(tmpSinkHelper.m_dwCookie);
+							if (nCount == 1)
+							{
+								this.m_RestoreSinkCP = null;
+								this.m_aRestoreSinkHelpers = null;
+							}
+							break;
+						}
+					}
+				}
+			}
+		}
+		public override event RestoreSink_PercentCompleteEventHandler PercentComplete 
+		{
+			add 
+			{
+				lock (this)
+				{
+					if (this.m_RestoreSinkCP == null) this.InitRestoreSink();
+					RestoreSink_SinkHelper tmpSinkHelper = new RestoreSink_SinkHelper();
+					int tmpCookie = 0;
+					this.m_RestoreSinkCP.Advise(tmpSinkHelper, out tmpCookie);
+					tmpSinkHelper.m_dwCookie = tmpCookie;
+					tmpSinkHelper.m_PercentCompleteDelegate = value;
+					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+				}
+			}
+			remove 
+			{
+				lock (this)
+				{
+					int nCount = this.m_aRestoreSinkHelpers.Count;
+					for (int nIndex=0; nIndex < nCount; nIndex++)
+					{
+						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];
+						if ((tmpSinkHelper.m_PercentCompleteDelegate != null) && (tmpSinkHelper.m_PercentCompleteDelegate.Equals(value)))
+						{
+							this.m_aRestoreSinkHelpers.RemoveAt(nIndex);
+							this.m_RestoreSinkCP.Unadvise(tmpSinkHelper.m_dwCookie);
+							if (nCount == 1)
+							{
+								this.m_RestoreSinkCP = null;
+								this.m_aRestoreSinkHelpers = null;
+							}
+							break;
+						}
+					}
+				}
+			}
+		}
+
+		public Restore2()
+		{
+		}
+		public virtual void Dispose() 
+		{
+			// Finalize is called directly, then finalization is suppressed so the collector does
+			// not call it a second time.
+			Finalize();
+			System.GC.SuppressFinalize(this);
+		}
+	}
+}

@@ -13,14 +13,13 @@ Public Class Form1
     End Sub
 
 
-    Public Shared Sub Main()
-        ' Windows Forms needs a single-threaded apartment, so set it before any form exists.
-        System.Threading.Thread.CurrentThread.ApartmentState = System.Threading.ApartmentState.STA
+    ' Windows Forms needs a single-threaded apartment: <STAThread()> gives Main's thread one before any form exists.
+    <STAThread()> Public Shared Sub Main()
         Application.Run(New Form1())
     End Sub
 
 
-    Private Sub cmdGoSync_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdGoSync_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdGoSync.Click
         txtBody.Text = ""
 
         ' Create the request object
@@ -40,6 +39,17 @@ Public Class Form1
         txtBody.Text = reader.ReadToEnd()
         ' Closing the reader also closes the response stream.
         reader.Close()
+    End Sub
+
+    Private Sub cmdGoAsync_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdGoAsync.Click
+        txtBody.Text = ""
+
+        ' Create the request object
+        Dim request As HttpWebRequest
+        request = HttpWebRequest.Create(txtAddress.Text)
+
+        ' Begin the request; ResponseReceived gets the request back from AsyncState
+        request.BeginGetResponse(AddressOf ResponseReceived, request)
     End Sub
 
     Private Sub ResponseReceived(ByVal ar As IAsyncResult)

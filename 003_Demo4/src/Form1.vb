@@ -16,7 +16,6 @@ Public Class Form1
     End Sub
 
     <STAThread()> Public Shared Sub Main()
-        Thread.CurrentThread.ApartmentState = ApartmentState.STA
         Application.Run(New Form1())
     End Sub
 
@@ -42,6 +41,17 @@ Public Class Form1
         Reader = New StreamReader(Resp.GetResponseStream())
 
         txtBody.Text = Reader.ReadToEnd()
+    End Sub
+
+    Private Sub cmdGoAsync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGoAsync.Click
+        txtBody.Text = ""
+
+        objGetter.URL = txtAddress.Text
+
+        ' GoGetIt runs on a worker thread that this thread does not wait for, so that the
+        ' Invoke in objGetter_responseReceived can run here.
+        Dim Worker As New Thread(AddressOf objGetter.GoGetIt)
+        Worker.Start()
     End Sub
 
     Private Delegate Sub SetResponse(ByVal sResponse As String)

@@ -137,11 +137,11 @@ namespace SQLDMO
 		{
 		}
 		/// <summary>
-		/// Runs the Finalize cleanup now so the garbage collector does not run it a second time.
+		/// Releases the COM object behind this wrapper; members used afterwards throw.
 		/// </summary>
 		virtual public void Dispose()
 		{
-			Finalize();
+			Marshal.ReleaseComObject(this);
 			GC.SuppressFinalize(this);
 		}
 	}

@@ -6,7 +6,7 @@ namespace SQLDMO
     [System.Runtime.InteropServices.ClassInterfaceAttribute((System.Int16)(0))]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("SQLDMO.TransferSink\0\0")]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    public class __Transfer : SQLDMO._Transfer, SQLDMO._Transfer2
+    public partial class __Transfer : SQLDMO._Transfer, SQLDMO._Transfer2
     {
 
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -74,7 +74,7 @@ namespace SQLDMO
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("SQLDMO.TransferSink\0\0")]
     [System.Runtime.InteropServices.GuidAttribute("10021EC1-E260-11CF-AE68-00AA004A34D5")]
     [System.Runtime.InteropServices.TypeLibTypeAttribute((System.Int16)(2))]
-    public class __Transfer2 : SQLDMO._Transfer2, SQLDMO._Transfer
+    public partial class __Transfer2 : SQLDMO._Transfer2, SQLDMO._Transfer
     {
 
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]

@@ -168,9 +168,8 @@ namespace SQLDMO
 		}
 		public virtual void Dispose() 
 		{
-			// Finalize is called directly, then finalization is suppressed so the collector does
-			// not call it a second time.
-			Finalize();
+			// Releases the COM object behind this wrapper, then finalization is suppressed.
+			Marshal.ReleaseComObject(this);
 			System.GC.SuppressFinalize(this);
 		}
 	}

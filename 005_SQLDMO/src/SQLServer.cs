@@ -302,12 +302,11 @@ namespace SQLDMO
 		{
 		}
 		/// <summary>
-		/// Runs the Finalize cleanup now and tells the garbage collector not to run it again for
-		/// this object.
+		/// Releases the COM object behind this wrapper; members used afterwards throw.
 		/// </summary>
 		virtual public void Dispose()
 		{
-			Finalize();
+			Marshal.ReleaseComObject(this);
 			GC.SuppressFinalize(this);
 		}
 	}

@@ -251,11 +251,11 @@ namespace SQLDMO
 		{
 		}
 		/// <summary>
-		/// Runs the Finalize cleanup now and suppresses the later finalizer call for this object.
+		/// Releases the COM object behind this wrapper; members used afterwards throw.
 		/// </summary>
 		virtual public void Dispose()
 		{
-			Finalize();
+			Marshal.ReleaseComObject(this);
 			GC.SuppressFinalize(this);
 		}
 	}

@@ -7,7 +7,7 @@ using System.Runtime.InteropServices;
 
 namespace SQLDMOServer
 {
-    public class HostObject : UCOMIConnectionPointContainer
+    class HostObject : UCOMIConnectionPointContainer
     {
         // CONNECT_E_NOCONNECTION: no such connection point, or no such cookie.
         internal const int NoConnection = unchecked((int) 0x80040200);
@@ -33,7 +33,7 @@ namespace SQLDMOServer
 
         /// <summary>Calls the sink method of that name on each advised sink, in the order of their
         /// cookies, and returns what each returned.</summary>
-        public object[] Raise(string eventName, params object[] args)
+        internal object[] Raise(string eventName, params object[] args)
         {
             var method = point.Sink.GetMethod(eventName);
             if (method == null)
@@ -42,6 +42,11 @@ namespace SQLDMOServer
             foreach (var sink in point.Sinks())
                 results.Add(method.Invoke(sink, args));
             return results.ToArray();
+        }
+
+        protected static NotSupportedException NotCarriedOut()
+        {
+            return new NotSupportedException("The stand-in does not carry out this member.");
         }
     }
 

@@ -22,11 +22,6 @@ namespace SQLDMOServer
         public void Abort() { throw NotCarriedOut(); }
 
         public string GenerateSQL() { throw NotCarriedOut(); }
-
-        internal static NotSupportedException NotCarriedOut()
-        {
-            return new NotSupportedException("The stand-in does not carry out this member.");
-        }
     }
 
     class ServerObject : HostObject, _SQLServer
@@ -38,27 +33,27 @@ namespace SQLDMOServer
     {
         public BulkCopyObject() : base(typeof(BulkCopySink)) { }
 
-        public void Abort() { throw BackupObject.NotCarriedOut(); }
+        public void Abort() { throw NotCarriedOut(); }
 
-        public void SetCodePage(SQLDMO_BCP_CODEPAGE_TYPE lNew, object UserCodePage) { throw BackupObject.NotCarriedOut(); }
+        public void SetCodePage(SQLDMO_BCP_CODEPAGE_TYPE lNew, object UserCodePage) { throw NotCarriedOut(); }
     }
 
     class TransferObject : HostObject, _Transfer, _Transfer2
     {
         public TransferObject() : base(typeof(TransferSink)) { }
 
-        public void AddObjectByName(string ObjectName, SQLDMO_OBJECT_TYPE ObjectType, object Owner) { throw BackupObject.NotCarriedOut(); }
+        public void AddObjectByName(string ObjectName, SQLDMO_OBJECT_TYPE ObjectType, object Owner) { throw NotCarriedOut(); }
 
-        public void AddObject(DBObject DBObject) { throw BackupObject.NotCarriedOut(); }
+        public void AddObject(DBObject DBObject) { throw NotCarriedOut(); }
 
-        public NameList ListObjectNames(SQLDMO_OBJECT_TYPE ObjectType) { throw BackupObject.NotCarriedOut(); }
+        public NameList ListObjectNames(SQLDMO_OBJECT_TYPE ObjectType) { throw NotCarriedOut(); }
 
-        public void Abort() { throw BackupObject.NotCarriedOut(); }
+        public void Abort() { throw NotCarriedOut(); }
 
-        public string RetrieveErrors() { throw BackupObject.NotCarriedOut(); }
+        public string RetrieveErrors() { throw NotCarriedOut(); }
 
-        public string RetrieveWriteFileErrors() { throw BackupObject.NotCarriedOut(); }
+        public string RetrieveWriteFileErrors() { throw NotCarriedOut(); }
 
-        public void RemoveAllObjects() { throw BackupObject.NotCarriedOut(); }
+        public void RemoveAllObjects() { throw NotCarriedOut(); }
     }
 }

@@ -1,6 +1,6 @@
 // Stands in for the COM server behind 005_SQLDMO, which these machines lack. Register hands its
 // factory to the native CoCreateInstance stand-in (libole32.so, from ../ole32), so that creating
-// one of the twelve event wrappers creates one of the objects below; Raise lets a caller raise a
+// one of the twelve event wrappers creates one of the stand-in's objects; Raise lets a caller raise a
 // sink event that no declared member starts.
 using System;
 using System.Collections.Generic;
@@ -61,8 +61,8 @@ namespace SQLDMOServer
             }
         }
 
-        /// <summary>The stand-in's object behind a wrapper that it created.</summary>
-        public static HostObject Of(object wrapper)
+        // The stand-in's object behind a wrapper that it created.
+        static HostObject Of(object wrapper)
         {
             IntPtr unknown = Marshal.GetIUnknownForObject(wrapper);
             try

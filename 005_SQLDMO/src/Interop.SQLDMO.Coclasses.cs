@@ -10,7 +10,6 @@ namespace SQLDMO
     // which its wrapper finds the connection point of its sink; the wrappers override the events,
     // or the add_X and remove_X methods, declared here.
 
-
     public partial class __Backup : UCOMIConnectionPointContainer
     {
         [method: MethodImpl(MethodImplOptions.InternalCall)]

@@ -10,7 +10,6 @@ namespace SQLDMO
     // wrappers list. BulkCopy, SQLServer and Transfer subscribe through add_X and remove_X methods,
     // which can't implement an event, so their event interfaces are empty.
 
-
     [ComImport, Guid("10021F09-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
     public interface BackupSink
     {

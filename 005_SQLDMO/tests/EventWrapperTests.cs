@@ -47,9 +47,9 @@ namespace SQLDMO.Tests
             wrapper.GetType().GetMethod("remove_" + eventName).Invoke(wrapper, new object[] { handler });
         }
 
-        // A handler for the event that notes the arguments of each call, and returns the given
-        // answer where the event returns bool.
-        static Delegate Recorder(object wrapper, string eventName, List<object[]> calls, bool answer = true)
+        // A handler for the event that notes the arguments of each call, and answers true where the
+        // event returns bool.
+        static Delegate Recorder(object wrapper, string eventName, List<object[]> calls)
         {
             var type = wrapper.GetType().GetMethod("add_" + eventName).GetParameters()[0].ParameterType;
             var invoke = type.GetMethod("Invoke");
@@ -57,7 +57,7 @@ namespace SQLDMO.Tests
             Expression body = Expression.Call(Expression.Constant(calls), typeof(List<object[]>).GetMethod("Add"),
                 Expression.NewArrayInit(typeof(object), parameters.Select(p => Expression.Convert(p, typeof(object)))));
             if (invoke.ReturnType == typeof(bool))
-                body = Expression.Block(body, Expression.Constant(answer));
+                body = Expression.Block(body, Expression.Constant(true));
             return Expression.Lambda(type, body, parameters).Compile();
         }
 
@@ -147,7 +147,7 @@ namespace SQLDMO.Tests
         public void ABoolEventsResultReachesTheHost(Type type, string eventName)
         {
             var wrapper = Activator.CreateInstance(type);
-            Add(wrapper, eventName, Recorder(wrapper, eventName, new List<object[]>(), answer: true));
+            Add(wrapper, eventName, Recorder(wrapper, eventName, new List<object[]>()));
             // A helper advised for another event answers false.
             Add(wrapper, "CommandSent", Recorder(wrapper, "CommandSent", new List<object[]>()));
 

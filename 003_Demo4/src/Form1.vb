@@ -41,6 +41,8 @@ Public Class Form1
         Reader = New StreamReader(Resp.GetResponseStream())
 
         txtBody.Text = Reader.ReadToEnd()
+        ' Closing the reader also closes the response stream.
+        Reader.Close()
     End Sub
 
     Private Sub cmdGoAsync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGoAsync.Click

@@ -41,6 +41,7 @@ Public Class GoGetMyPage
 
         ' Handlers run on the calling thread before GoGetIt returns.
         RaiseEvent responseReceived(Reader.ReadToEnd())
+        Reader.Close()
     End Sub
 
 End Class

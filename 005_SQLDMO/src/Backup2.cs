@@ -61,7 +61,7 @@ namespace SQLDMO
 				{
 					// Count is read before RemoveAt, so nCount == 1 below means the list has just
 					// become empty.
-					int nCount = this.m_aBackupSinkHelpers.Count;
+					int nCount = (this.m_aBackupSinkHelpers == null) ? 0 : this.m_aBackupSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						BackupSink_SinkHelper tmpSinkHelper = (BackupSink_SinkHelper) this.m_aBackupSinkHelpers[nIndex];
@@ -105,7 +105,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aBackupSinkHelpers.Count;
+					int nCount = (this.m_aBackupSinkHelpers == null) ? 0 : this.m_aBackupSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						BackupSink_SinkHelper tmpSinkHelper = (BackupSink_SinkHelper) this.m_aBackupSinkHelpers[nIndex];
@@ -143,7 +143,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aBackupSinkHelpers.Count;
+					int nCount = (this.m_aBackupSinkHelpers == null) ? 0 : this.m_aBackupSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						BackupSink_SinkHelper tmpSinkHelper = (BackupSink_SinkHelper) this.m_aBackupSinkHelpers[nIndex];

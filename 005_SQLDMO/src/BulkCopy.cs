@@ -59,7 +59,7 @@ namespace SQLDMO
 			{
 				// cnt is read before RemoveAt, so a cnt of 1 means this remove empties the list
 				// and both fields are reset.
-				int cnt = m_aBulkCopySinkHelpers.Count;
+				int cnt = (m_aBulkCopySinkHelpers == null) ? 0 : m_aBulkCopySinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					BulkCopySink_SinkHelper tmpSinkHelper = (BulkCopySink_SinkHelper) m_aBulkCopySinkHelpers[i];
@@ -111,7 +111,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aBulkCopySinkHelpers.Count;
+				int cnt = (m_aBulkCopySinkHelpers == null) ? 0 : m_aBulkCopySinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					BulkCopySink_SinkHelper tmpSinkHelper = (BulkCopySink_SinkHelper) m_aBulkCopySinkHelpers[i];

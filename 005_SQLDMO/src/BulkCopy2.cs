@@ -59,7 +59,7 @@ namespace SQLDMO
 				{
 					// Read before RemoveAt, so nCount == 1 below means the list has just become
 					// empty.
-					int nCount = this.m_aBulkCopySinkHelpers.Count;
+					int nCount = (this.m_aBulkCopySinkHelpers == null) ? 0 : this.m_aBulkCopySinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						BulkCopySink_SinkHelper tmpSinkHelper = (BulkCopySink_SinkHelper) this.m_aBulkCopySinkHelpers[nIndex];
@@ -102,7 +102,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aBulkCopySinkHelpers.Count;
+					int nCount = (this.m_aBulkCopySinkHelpers == null) ? 0 : this.m_aBulkCopySinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						BulkCopySink_SinkHelper tmpSinkHelper = (BulkCopySink_SinkHelper) this.m_aBulkCopySinkHelpers[nIndex];

@@ -54,7 +54,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aReplicationSinkHelpers.Count;
+                    int count = (m_aReplicationSinkHelpers == null) ? 0 : m_aReplicationSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ReplicationSink_SinkHelper h = (global::SQLDMO.ReplicationSink_SinkHelper)m_aReplicationSinkHelpers[i];
@@ -101,7 +101,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aReplicationSinkHelpers.Count;
+                    int count = (m_aReplicationSinkHelpers == null) ? 0 : m_aReplicationSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ReplicationSink_SinkHelper h = (global::SQLDMO.ReplicationSink_SinkHelper)m_aReplicationSinkHelpers[i];

@@ -59,7 +59,7 @@ namespace SQLDMO
 				{
 					// Read before RemoveAt, so nCount == 1 below means the list has just become
 					// empty.
-					int nCount = this.m_aReplicationSinkHelpers.Count;
+					int nCount = (this.m_aReplicationSinkHelpers == null) ? 0 : this.m_aReplicationSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						ReplicationSink_SinkHelper tmpSinkHelper = (ReplicationSink_SinkHelper) this.m_aReplicationSinkHelpers[nIndex];
@@ -102,7 +102,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aReplicationSinkHelpers.Count;
+					int nCount = (this.m_aReplicationSinkHelpers == null) ? 0 : this.m_aReplicationSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						ReplicationSink_SinkHelper tmpSinkHelper = (ReplicationSink_SinkHelper) this.m_aReplicationSinkHelpers[nIndex];

@@ -60,7 +60,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aRestoreSinkHelpers.Count;
+                    int count = (m_aRestoreSinkHelpers == null) ? 0 : m_aRestoreSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.RestoreSink_SinkHelper h = (global::SQLDMO.RestoreSink_SinkHelper)m_aRestoreSinkHelpers[i];
@@ -110,7 +110,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aRestoreSinkHelpers.Count;
+                    int count = (m_aRestoreSinkHelpers == null) ? 0 : m_aRestoreSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.RestoreSink_SinkHelper h = (global::SQLDMO.RestoreSink_SinkHelper)m_aRestoreSinkHelpers[i];
@@ -151,7 +151,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aRestoreSinkHelpers.Count;
+                    int count = (m_aRestoreSinkHelpers == null) ? 0 : m_aRestoreSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.RestoreSink_SinkHelper h = (global::SQLDMO.RestoreSink_SinkHelper)m_aRestoreSinkHelpers[i];

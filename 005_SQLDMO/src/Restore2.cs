@@ -61,7 +61,7 @@ namespace SQLDMO
 				{
 					// Count is read before RemoveAt, so nCount == 1 below means the list has just
 					// become empty.
-					int nCount = this.m_aRestoreSinkHelpers.Count;
+					int nCount = (this.m_aRestoreSinkHelpers == null) ? 0 : this.m_aRestoreSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];
@@ -105,7 +105,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aRestoreSinkHelpers.Count;
+					int nCount = (this.m_aRestoreSinkHelpers == null) ? 0 : this.m_aRestoreSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];
@@ -143,7 +143,7 @@ namespace SQLDMO
 			{
 				lock (this)
 				{
-					int nCount = this.m_aRestoreSinkHelpers.Count;
+					int nCount = (this.m_aRestoreSinkHelpers == null) ? 0 : this.m_aRestoreSinkHelpers.Count;
 					for (int nIndex=0; nIndex < nCount; nIndex++)
 					{
 						RestoreSink_SinkHelper tmpSinkHelper = (RestoreSink_SinkHelper) this.m_aRestoreSinkHelpers[nIndex];

@@ -69,7 +69,7 @@ namespace SQLDMO
 			{
 				// Count is read before removal, so a cnt of 1 below means the helper being removed
 				// was the last one.
-				int cnt = m_aServerSinkHelpers.Count;
+				int cnt = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					ServerSink_SinkHelper tmpSinkHelper = (ServerSink_SinkHelper) m_aServerSinkHelpers[i];
@@ -124,7 +124,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aServerSinkHelpers.Count;
+				int cnt = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					ServerSink_SinkHelper tmpSinkHelper = (ServerSink_SinkHelper) m_aServerSinkHelpers[i];
@@ -176,7 +176,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aServerSinkHelpers.Count;
+				int cnt = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					ServerSink_SinkHelper tmpSinkHelper = (ServerSink_SinkHelper) m_aServerSinkHelpers[i];
@@ -226,7 +226,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aServerSinkHelpers.Count;
+				int cnt = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					ServerSink_SinkHelper tmpSinkHelper = (ServerSink_SinkHelper) m_aServerSinkHelpers[i];
@@ -276,7 +276,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aServerSinkHelpers.Count;
+				int cnt = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					ServerSink_SinkHelper tmpSinkHelper = (ServerSink_SinkHelper) m_aServerSinkHelpers[i];

@@ -59,7 +59,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aServerSinkHelpers.Count;
+                    int count = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ServerSink_SinkHelper h = (global::SQLDMO.ServerSink_SinkHelper)m_aServerSinkHelpers[i];
@@ -108,7 +108,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aServerSinkHelpers.Count;
+                    int count = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ServerSink_SinkHelper h = (global::SQLDMO.ServerSink_SinkHelper)m_aServerSinkHelpers[i];
@@ -151,7 +151,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aServerSinkHelpers.Count;
+                    int count = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ServerSink_SinkHelper h = (global::SQLDMO.ServerSink_SinkHelper)m_aServerSinkHelpers[i];
@@ -193,7 +193,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aServerSinkHelpers.Count;
+                    int count = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ServerSink_SinkHelper h = (global::SQLDMO.ServerSink_SinkHelper)m_aServerSinkHelpers[i];
@@ -234,7 +234,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aServerSinkHelpers.Count;
+                    int count = (m_aServerSinkHelpers == null) ? 0 : m_aServerSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.ServerSink_SinkHelper h = (global::SQLDMO.ServerSink_SinkHelper)m_aServerSinkHelpers[i];

@@ -64,7 +64,7 @@ namespace SQLDMO
 			try
 			{
 				// Count before removal; a cnt of 1 below means this remove empties the list.
-				int cnt = m_aTransferSinkHelpers.Count;
+				int cnt = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					TransferSink_SinkHelper tmpSinkHelper = (TransferSink_SinkHelper) m_aTransferSinkHelpers[i];
@@ -119,7 +119,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aTransferSinkHelpers.Count;
+				int cnt = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					// Only the ScriptTransferPercentComplete field is compared, and the first
@@ -172,7 +172,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aTransferSinkHelpers.Count;
+				int cnt = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					TransferSink_SinkHelper tmpSinkHelper = (TransferSink_SinkHelper) m_aTransferSinkHelpers[i];
@@ -223,7 +223,7 @@ namespace SQLDMO
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int cnt = m_aTransferSinkHelpers.Count;
+				int cnt = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
 				for (int i = 0; i < cnt; i++)
 				{
 					TransferSink_SinkHelper tmpSinkHelper = (TransferSink_SinkHelper) m_aTransferSinkHelpers[i];

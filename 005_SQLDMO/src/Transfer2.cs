@@ -57,7 +57,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aTransferSinkHelpers.Count;
+                    int count = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.TransferSink_SinkHelper h = (global::SQLDMO.TransferSink_SinkHelper)m_aTransferSinkHelpers[i];
@@ -106,7 +106,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aTransferSinkHelpers.Count;
+                    int count = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.TransferSink_SinkHelper h = (global::SQLDMO.TransferSink_SinkHelper)m_aTransferSinkHelpers[i];
@@ -147,7 +147,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aTransferSinkHelpers.Count;
+                    int count = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.TransferSink_SinkHelper h = (global::SQLDMO.TransferSink_SinkHelper)m_aTransferSinkHelpers[i];
@@ -190,7 +190,7 @@ namespace SQLDMO
             {
                 lock (this)
                 {
-                    int count = m_aTransferSinkHelpers.Count;
+                    int count = (m_aTransferSinkHelpers == null) ? 0 : m_aTransferSinkHelpers.Count;
                     for (int i = 0; i < count; i++)
                     {
                         global::SQLDMO.TransferSink_SinkHelper h = (global::SQLDMO.TransferSink_SinkHelper)m_aTransferSinkHelpers[i];

@@ -140,6 +140,24 @@ namespace SQLDMO.Tests
         }
 
         [Theory]
+        [MemberData(nameof(Events))]
+        public void RemovingAHandlerBeforeAnyAddOrAfterTheLastRemoveDoesNothing(Type type, string eventName)
+        {
+            var wrapper = Activator.CreateInstance(type);
+            var calls = new List<object[]>();
+            var handler = Recorder(wrapper, eventName, calls);
+            Remove(wrapper, eventName, handler);
+            Add(wrapper, eventName, handler);
+            Remove(wrapper, eventName, handler);
+            Remove(wrapper, eventName, handler);
+
+            Add(wrapper, eventName, handler);
+            Server.Raise(wrapper, eventName, ArgumentsOf(type, eventName));
+
+            Assert.Single(calls);
+        }
+
+        [Theory]
         [InlineData(typeof(SQLServer), "ConnectionBroken")]
         [InlineData(typeof(SQLServer), "QueryTimeout")]
         [InlineData(typeof(SQLServer2), "ConnectionBroken")]

@@ -1,11 +1,8 @@
 using System;
-using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
 
 namespace TestDelegate {
-    [StandardModule()]
-    internal sealed class Module1 {
+    internal static class Module1 {
         public delegate void Log(string Message);
 
         [STAThread()]
@@ -23,7 +20,7 @@ namespace TestDelegate {
         public static void Work(Log LogC)
         {
             LogC("Start Work");
-            for (int a = 0, loopTo = 4; a <= loopTo; a++)
+            for (int a = 0; a <= 4; a++)
             {
                 LogC("Step" + a);
             }

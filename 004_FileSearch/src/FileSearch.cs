@@ -1,6 +1,4 @@
 using System;
-using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System.IO;
 
 namespace FileSearch
@@ -92,16 +90,13 @@ namespace FileSearch
 		
 		private void Search(string fileFilter, string startDirectory, bool recursiveSearch)
 		{
-			const bool not_m_Status = true;
-			if (Status == not_m_Status)
+			if (Status)
 			{
 				return;
 			}
 			
-			string dirfile;
 			string[] asFilenames;
 			string[] asDirectories;
-			string dir;
 
 			try
 			{
@@ -109,32 +104,28 @@ namespace FileSearch
 				
 				foreach (var currentFilename in asFilenames)
 				{
-					dirfile = Conversions.ToString(currentFilename);
-					
-					m_callback(dirfile);
+					m_callback(currentFilename);
 				}
 			}
-			catch (Exception excep)
+			catch (Exception)
 			{
 				
 			}
 			
 			try
 			{
-			if (recursiveSearch == true)
+			if (recursiveSearch)
 			{
 				
 				asDirectories = Directory.GetDirectories(startDirectory);
 				
 				foreach (var currentDirectory in asDirectories)
 				{
-					dir = Conversions.ToString(currentDirectory);
-					
-					Search(fileFilter, dir, recursiveSearch);
+					Search(fileFilter, currentDirectory, recursiveSearch);
 				}
 			}
 			}
-			catch (Exception excep)
+			catch (Exception)
 			{
 			}
 		}

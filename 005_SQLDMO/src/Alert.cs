@@ -8,8 +8,8 @@ namespace SQLDMO
     /// Every extern body is supplied by the COM object. Each call is forwarded to it, and a failing
     /// HRESULT surfaces as a COMException.
     /// </summary>
-    [Guid("10040600-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 2)]
-    [ComImport, ClassInterface((short) 0)]
+    [Guid("10040600-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ComImport, ClassInterface(ClassInterfaceType.None)]
     public class Alert : _Alert
     {
         /// <summary>

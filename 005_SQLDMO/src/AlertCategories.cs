@@ -11,7 +11,7 @@ namespace SQLDMO
     /// Reordering or inserting a member shifts every later call.
     /// </summary>
     [Guid("10041506-E260-11CF-AE68-00AA004A34D5"), ComImport, DefaultMember("Item")]
-    [TypeLibType((short) 0x10c0)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface AlertCategories : _IVSQLDMOStdObject, IEnumerable
     {
         [DispId(1)]
@@ -54,7 +54,7 @@ namespace SQLDMO
         /// DispId -4 is the COM enumerator member. The custom marshaler wraps the returned
         /// IEnumVARIANT as an IEnumerator so foreach works.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall), DispId(-4), TypeLibFunc((short) 1)]
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers")]
         new IEnumerator GetEnumerator();
         [DispId(5)]

@@ -9,7 +9,7 @@ namespace SQLDMO
     // for it. Their GUIDs follow the numbering of these files: a coclass ends in 00, its interface
     // in 06, and the interface of its second version in 16.
 
-    [ComImport, Guid("10040606-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10040606-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Alert
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(100)]
@@ -38,7 +38,7 @@ namespace SQLDMO
         QueryResults EnumNotifications([In] SQLDMO_NOTIFY_TYPE NotifyMethod, [In] SQLDMO_ENUMNOTIFY_TYPE OperatorsToEnum, [In, MarshalAs(UnmanagedType.Struct), Optional] object OperatorName);
     }
 
-    [ComImport, Guid("10020106-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020106-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Application
     {
         [DispId(100), MethodImpl(MethodImplOptions.InternalCall)]
@@ -48,7 +48,7 @@ namespace SQLDMO
         NameList ListAvailableSQLServers();
     }
 
-    [ComImport, Guid("10021F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Backup
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -63,7 +63,7 @@ namespace SQLDMO
         string GenerateSQL();
     }
 
-    [ComImport, Guid("10021F16-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021F16-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Backup2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -78,7 +78,7 @@ namespace SQLDMO
         string GenerateSQL();
     }
 
-    [ComImport, Guid("10021106-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021106-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _BackupDevice
     {
         [DispId(0x6c), MethodImpl(MethodImplOptions.InternalCall)]
@@ -94,7 +94,7 @@ namespace SQLDMO
         QueryResults ReadMediaHeader();
     }
 
-    [ComImport, Guid("10021C06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021C06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _BulkCopy
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -105,7 +105,7 @@ namespace SQLDMO
         void SetCodePage([In] SQLDMO_BCP_CODEPAGE_TYPE lNew, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object UserCodePage);
     }
 
-    [ComImport, Guid("10021C16-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021C16-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _BulkCopy2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -116,7 +116,7 @@ namespace SQLDMO
         void SetCodePage([In] SQLDMO_BCP_CODEPAGE_TYPE lNew, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object UserCodePage);
     }
 
-    [ComImport, Guid("10021406-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021406-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Language
     {
         [return: MarshalAs(UnmanagedType.BStr)]
@@ -127,7 +127,7 @@ namespace SQLDMO
         string get_Day([In] int Day);
     }
 
-    [ComImport, Guid("10023306-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10023306-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _LinkedServer
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(100)]
@@ -150,7 +150,7 @@ namespace SQLDMO
         QueryResults EnumColumns([In, MarshalAs(UnmanagedType.Struct), Optional] object TableName, [In, Optional, MarshalAs(UnmanagedType.Struct)] object SchemaName, [In, Optional, MarshalAs(UnmanagedType.Struct)] object CatalogName, [In, MarshalAs(UnmanagedType.Struct), Optional] object ColumnName);
     }
 
-    [ComImport, Guid("10023316-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10023316-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _LinkedServer2
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(100)]
@@ -178,7 +178,7 @@ namespace SQLDMO
         void Refresh();
     }
 
-    [ComImport, Guid("10030506-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030506-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _MergeArticle
     {
         [DispId(100)]
@@ -197,7 +197,7 @@ namespace SQLDMO
         string ScriptDestinationObject([In] [Optional] [MarshalAs(UnmanagedType.Struct)] object ScriptType, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object ScriptFilePath, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object Script2Type);
     }
 
-    [ComImport, Guid("10030516-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030516-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _MergeArticle2
     {
         [DispId(100)]
@@ -226,7 +226,7 @@ namespace SQLDMO
         string ScriptDestinationObject2([In] [Optional] [MarshalAs(UnmanagedType.Struct)] object ScriptType, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object ScriptFilePath, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object Script2Type, [In] [Optional] [MarshalAs(UnmanagedType.BStr)] string bstrDestinationObject);
     }
 
-    [ComImport, Guid("10036106-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10036106-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _MergeDynamicSnapshotJob
     {
         [DispId(100)]
@@ -239,7 +239,7 @@ namespace SQLDMO
         void CancelAlter();
     }
 
-    [ComImport, Guid("10020D06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020D06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _StoredProcedure
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -279,7 +279,7 @@ namespace SQLDMO
         void Alter([In] [MarshalAs(UnmanagedType.BStr)] string NewText);
     }
 
-    [ComImport, Guid("10020D16-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020D16-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _StoredProcedure2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -319,7 +319,7 @@ namespace SQLDMO
         void Alter([In] [MarshalAs(UnmanagedType.BStr)] string NewText);
     }
 
-    [ComImport, Guid("10021E06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021E06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Transfer
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -338,16 +338,16 @@ namespace SQLDMO
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(104)]
-        [TypeLibFunc((short) 64)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         string RetrieveErrors();
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(105)]
-        [TypeLibFunc((short) 64)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         string RetrieveWriteFileErrors();
     }
 
-    [ComImport, Guid("10021E16-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10021E16-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Transfer2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -366,19 +366,19 @@ namespace SQLDMO
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(104)]
-        [TypeLibFunc((short) 64)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         string RetrieveErrors();
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(105)]
-        [TypeLibFunc((short) 64)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         string RetrieveWriteFileErrors();
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(106)]
         void RemoveAllObjects();
     }
 
-    [ComImport, Guid("10030B06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030B06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _TransPullSubscription
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -406,7 +406,7 @@ namespace SQLDMO
         void ReInitialize();
     }
 
-    [ComImport, Guid("10030B16-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030B16-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _TransPullSubscription2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -434,7 +434,7 @@ namespace SQLDMO
         void ReInitialize();
     }
 
-    [ComImport, Guid("10030306-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030306-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _TransSubscription
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -458,7 +458,7 @@ namespace SQLDMO
         void ReInitialize();
     }
 
-    [ComImport, Guid("10030316-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030316-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _TransSubscription2
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
@@ -482,7 +482,7 @@ namespace SQLDMO
         void ReInitialize();
     }
 
-    [ComImport, Guid("10020806-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020806-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _UserDefinedDatatype
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(100)]
@@ -502,7 +502,7 @@ namespace SQLDMO
         void BindRule([In, MarshalAs(UnmanagedType.BStr)] string RuleOwner, [In, MarshalAs(UnmanagedType.BStr)] string RuleName, [In] bool Bind);
     }
 
-    [ComImport, Guid("10020816-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020816-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _UserDefinedDatatype2
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(100)]
@@ -522,7 +522,7 @@ namespace SQLDMO
         void BindRule([In, MarshalAs(UnmanagedType.BStr)] string RuleOwner, [In, MarshalAs(UnmanagedType.BStr)] string RuleName, [In] bool Bind);
     }
 
-    [ComImport, Guid("10023706-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10023706-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _UserDefinedFunction
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(100)]
@@ -558,7 +558,7 @@ namespace SQLDMO
     // Interfaces that these files use only as types. Those whose coclass or collection is in these
     // files take their GUID from its numbering; for the others no file names one, and theirs are new.
 
-    [ComImport, Guid("69C6F797-1A10-4F62-969D-36F3C351C752"), TypeLibType((short) 4288)]
+    [ComImport, Guid("69C6F797-1A10-4F62-969D-36F3C351C752"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _IVSQLDMOStdObject
     {
         [DispId(1)]
@@ -595,62 +595,62 @@ namespace SQLDMO
         }
     }
 
-    [ComImport, Guid("A7458343-5CBF-46A2-87A7-437519FDD071"), TypeLibType((short) 4288)]
+    [ComImport, Guid("A7458343-5CBF-46A2-87A7-437519FDD071"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Category
     {
     }
 
-    [ComImport, Guid("002E872A-A39E-4FEE-9689-7D9359D01AC0"), TypeLibType((short) 4288)]
+    [ComImport, Guid("002E872A-A39E-4FEE-9689-7D9359D01AC0"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Database
     {
     }
 
-    [ComImport, Guid("10020F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _Key
     {
     }
 
-    [ComImport, Guid("10022F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10022F06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _ServerRole
     {
     }
 
-    [ComImport, Guid("10020206-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020206-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _SQLServer
     {
     }
 
-    [ComImport, Guid("10030106-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10030106-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _TransPublication
     {
     }
 
-    [ComImport, Guid("10020B06-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, Guid("10020B06-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _User
     {
     }
 
-    [ComImport, Guid("06E5A85E-6749-4302-B854-0CB4EB988A82"), TypeLibType((short) 4288)]
+    [ComImport, Guid("06E5A85E-6749-4302-B854-0CB4EB988A82"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface DBObject
     {
     }
 
-    [ComImport, Guid("792C36FA-F822-45AC-8794-329EA5023951"), TypeLibType((short) 4288)]
+    [ComImport, Guid("792C36FA-F822-45AC-8794-329EA5023951"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface NameList
     {
     }
 
-    [ComImport, Guid("1C3D77BB-BBB8-4364-9281-E76E1734AB10"), TypeLibType((short) 4288)]
+    [ComImport, Guid("1C3D77BB-BBB8-4364-9281-E76E1734AB10"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface Properties
     {
     }
 
-    [ComImport, Guid("1BA9916D-7327-4596-AAA9-63FC1CEE0E9C"), TypeLibType((short) 4288)]
+    [ComImport, Guid("1BA9916D-7327-4596-AAA9-63FC1CEE0E9C"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface QueryResults
     {
     }
 
-    [ComImport, Guid("8EA65E54-16E8-4B07-8016-E221D60819B8"), TypeLibType((short) 4288)]
+    [ComImport, Guid("8EA65E54-16E8-4B07-8016-E221D60819B8"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface SQLObjectList
     {
     }

@@ -10,7 +10,7 @@ namespace SQLDMO
     // wrappers list. BulkCopy, SQLServer and Transfer subscribe through add_X and remove_X methods,
     // which can't implement an event, so their event interfaces are empty.
 
-    [ComImport, Guid("10021F09-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10021F09-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface BackupSink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -30,7 +30,7 @@ namespace SQLDMO
     [ComVisible(false)]
     public delegate void BackupSink_PercentCompleteEventHandler([In] string Message, [In] int Percent);
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface BackupSink_Event
     {
         event BackupSink_CompleteEventHandler Complete;
@@ -38,7 +38,7 @@ namespace SQLDMO
         event BackupSink_PercentCompleteEventHandler PercentComplete;
     }
 
-    [ComImport, Guid("10021C09-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10021C09-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface BulkCopySink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -53,12 +53,12 @@ namespace SQLDMO
     [ComVisible(false)]
     public delegate void BulkCopySink_RowsCopiedEventHandler([In] string Message, [In] int Rows);
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface BulkCopySink_Event
     {
     }
 
-    [ComImport, Guid("10031009-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10031009-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ReplicationSink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -73,14 +73,14 @@ namespace SQLDMO
     [ComVisible(false)]
     public delegate void ReplicationSink_StatusMessageEventHandler([In] string Message);
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface ReplicationSink_Event
     {
         event ReplicationSink_PercentCompleteEventHandler PercentComplete;
         event ReplicationSink_StatusMessageEventHandler StatusMessage;
     }
 
-    [ComImport, Guid("10023206-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10023206-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface RestoreSink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -100,7 +100,7 @@ namespace SQLDMO
     [ComVisible(false)]
     public delegate void RestoreSink_PercentCompleteEventHandler([In] string Message, [In] int Percent);
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface RestoreSink_Event
     {
         event RestoreSink_CompleteEventHandler Complete;
@@ -108,7 +108,7 @@ namespace SQLDMO
         event RestoreSink_PercentCompleteEventHandler PercentComplete;
     }
 
-    [ComImport, Guid("10020209-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10020209-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ServerSink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -123,12 +123,12 @@ namespace SQLDMO
         bool QueryTimeout([In, MarshalAs(UnmanagedType.BStr)] string Message);
     }
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface ServerSink_Event
     {
     }
 
-    [ComImport, Guid("10021E09-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4096)]
+    [ComImport, Guid("10021E09-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface TransferSink
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(1)]
@@ -153,7 +153,7 @@ namespace SQLDMO
     [ComVisible(false)]
     public delegate void TransferSink_StatusMessageEventHandler([In] string Message);
 
-    [ComVisible(false), TypeLibType((short) 16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface TransferSink_Event
     {
     }

@@ -6,7 +6,7 @@ namespace SQLDMO
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
     
-    [ComImport, Guid("10020F03-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288), DefaultMember("Item")]
+    [ComImport, Guid("10020F03-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), DefaultMember("Item")]
     public interface Keys : _IVSQLDMOStdObject, IEnumerable
     {
         [DispId(1)]
@@ -42,7 +42,7 @@ namespace SQLDMO
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0)]
         _Key Item([In, MarshalAs(UnmanagedType.Struct)] object ItemIndex);
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler,CustomMarshalers")]
-        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 1), DispId(-4)]
+        [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)]
         IEnumerator GetEnumerator();
         [DispId(5)]
         int Count
@@ -58,7 +58,7 @@ namespace SQLDMO
         void Refresh([In, Optional, MarshalAs(UnmanagedType.Struct)] object ReleaseMemberObjects);
     }
 
-    [ComImport, TypeLibType((short) 2), ClassInterface((short) 0), Guid("10021400-E260-11CF-AE68-00AA004A34D5")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), Guid("10021400-E260-11CF-AE68-00AA004A34D5")]
     public class Language : _Language
     {
         [return: MarshalAs(UnmanagedType.BStr)]
@@ -69,7 +69,7 @@ namespace SQLDMO
         public virtual extern string get_Day([In] int Day);
     }
 
-    [ComImport, DefaultMember("Item"), Guid("10021403-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 4288)]
+    [ComImport, DefaultMember("Item"), Guid("10021403-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface Languages : _IVSQLDMOStdObject, IEnumerable
     {
         [DispId(1)]
@@ -105,7 +105,7 @@ namespace SQLDMO
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0)]
         _Language Item([In, MarshalAs(UnmanagedType.Struct)] object Index);
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler,CustomMarshalers")]
-        [DispId(-4), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 1)]
+        [DispId(-4), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         IEnumerator GetEnumerator();
         [DispId(5)]
         int Count
@@ -120,7 +120,7 @@ namespace SQLDMO
         void Refresh([In, Optional, MarshalAs(UnmanagedType.Struct)] object ReleaseMemberObjects);
     }
 
-    [Guid("10023300-E260-11CF-AE68-00AA004A34D5"), ComImport, TypeLibType((short) 2), ClassInterface((short) 0)]
+    [Guid("10023300-E260-11CF-AE68-00AA004A34D5"), ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
     public class LinkedServer : _LinkedServer, _LinkedServer2
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(100)]

@@ -156,7 +156,7 @@ namespace SQLDMO
         }
     }
 
-    [Guid("10040603-E260-11CF-AE68-00AA004A34D5"), DefaultMember("Item"), TypeLibType((short) 0x10C0), ComImport]
+    [Guid("10040603-E260-11CF-AE68-00AA004A34D5"), DefaultMember("Item"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), ComImport]
     public interface Alerts : _IVSQLDMOStdObject, IEnumerable
     {
         [DispId(1)]
@@ -197,7 +197,7 @@ namespace SQLDMO
         _Alert Item([In, MarshalAs(UnmanagedType.Struct)] object Index);
 
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler,CustomMarshalers")]
-        [TypeLibFunc((short) 1), MethodImpl(MethodImplOptions.InternalCall), DispId(-4)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall), DispId(-4)]
         IEnumerator GetEnumerator();
         [DispId(5)]
         int Count
@@ -224,7 +224,7 @@ namespace SQLDMO
         string Script([Optional, DefaultParameterValue(SQLDMO_SCRIPT_TYPE.SQLDMOScript_Default), In] SQLDMO_SCRIPT_TYPE ScriptType, [Optional, In, MarshalAs(UnmanagedType.Struct)] object ScriptFilePath, [In] SQLDMO_SCRIPT2_TYPE Script2Type = SQLDMO_SCRIPT2_TYPE.SQLDMOScript2_Default);
     }
 
-    [ClassInterface((short) 0), DefaultMember("Name"), TypeLibType((short) 11), Guid("10020100-E260-11CF-AE68-00AA004A34D5"), ComImport]
+    [ClassInterface(ClassInterfaceType.None), DefaultMember("Name"), TypeLibType(TypeLibTypeFlags.FAppObject | TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FPreDeclId), Guid("10020100-E260-11CF-AE68-00AA004A34D5"), ComImport]
     public class Application : _Application
     {
         [DispId(100), MethodImpl(MethodImplOptions.InternalCall)]
@@ -236,7 +236,7 @@ namespace SQLDMO
 
     }
 
-    [Guid("10021100-E260-11CF-AE68-00AA004A34D5"), TypeLibType((short) 2), ClassInterface((short) 0), ComImport]
+    [Guid("10021100-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None), ComImport]
     public class BackupDevice : _BackupDevice
     {
         [DispId(0x6c), MethodImpl(MethodImplOptions.InternalCall)]

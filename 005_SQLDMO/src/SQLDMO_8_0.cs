@@ -8,7 +8,7 @@ namespace SQLDMO {
     
     [ComImport()]
     [Guid("10030500-E260-11CF-AE68-00AA004A34D5")]
-    [TypeLibType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
     public class MergeArticle : _MergeArticle, _MergeArticle2 {
         
@@ -60,7 +60,7 @@ namespace SQLDMO {
     [ComImport()]
     [Guid("10030503-E260-11CF-AE68-00AA004A34D5")]
     [DefaultMember("Item")]
-    [TypeLibType(((short)(4288)))]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface MergeArticles : _IVSQLDMOStdObject, IEnumerable {
         
         [DispId(1)]
@@ -96,7 +96,7 @@ namespace SQLDMO {
         [return: MarshalAs(UnmanagedType.Interface)]
         _MergeArticle Item([In()] [MarshalAs(UnmanagedType.Struct)] object Index);
         
-        [TypeLibFunc(((short)(1)))]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler" +
             ", CustomMarshalers")]
@@ -125,7 +125,7 @@ namespace SQLDMO {
     [ComImport()]
     [Guid("100305C1-E260-11CF-AE68-00AA004A34D5")]
     [ClassInterface(ClassInterfaceType.None)]
-    [TypeLibType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class MergeArticle2 : _MergeArticle2, _MergeArticle {
         
         [DispId(100)]
@@ -179,7 +179,7 @@ namespace SQLDMO {
     
     [ComImport()]
     [Guid("10036100-E260-11CF-AE68-00AA004A34D5")]
-    [TypeLibType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
     public class MergeDynamicSnapshotJob : _MergeDynamicSnapshotJob {
         
@@ -199,7 +199,7 @@ namespace SQLDMO {
     [ComImport()]
     [Guid("10036103-E260-11CF-AE68-00AA004A34D5")]
     [DefaultMember("Item")]
-    [TypeLibType(((short)(4288)))]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface MergeDynamicSnapshotJobs : _IVSQLDMOStdObject, IEnumerable {
         
         [DispId(1)]
@@ -235,7 +235,7 @@ namespace SQLDMO {
         [return: MarshalAs(UnmanagedType.Interface)]
         _MergeDynamicSnapshotJob Item([In()] [MarshalAs(UnmanagedType.Struct)] object Index);
         
-        [TypeLibFunc(((short)(1)))]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler" +
             ", CustomMarshalers")]

@@ -22,10 +22,10 @@ namespace SQLDMO
 		private void InitBulkCopySink() 
 		{
 			System.Runtime.InteropServices.UCOMIConnectionPoint cp = null;
-			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = (System.Runtime.InteropServices.UCOMIConnectionPointContainer) this;
-			System.Guid tmpGuid = new System.Guid(new Byte[16] {9, 28, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213});
+			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
+			System.Guid tmpGuid = typeof(BulkCopySink).GUID;
 			cpc.FindConnectionPoint(ref tmpGuid, out cp);
-			m_BulkCopySinkCP = (System.Runtime.InteropServices.UCOMIConnectionPoint) cp;
+			m_BulkCopySinkCP = cp;
 			m_aBulkCopySinkHelpers = new System.Collections.ArrayList();
 		}
 		public override void add_BatchImported(BulkCopySink_BatchImportedEventHandler theEvent) 

@@ -28,10 +28,10 @@ namespace SQLDMO
 		private void InitBulkCopySink()
 		{
 			UCOMIConnectionPoint tmpConnectionPoint = null;
-			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer) this; 
-			Guid tmpGuid = new System.Guid(new byte[]{0x9,0x1C,0x2,0x10,0x60,0xE2,0xCF,0x11,0xAE,0x68,0x0,0xAA,0x0,0x4A,0x34,0xD5});
+			UCOMIConnectionPointContainer cpc = this;
+			Guid tmpGuid = typeof(BulkCopySink).GUID;
 			cpc.FindConnectionPoint( ref tmpGuid, out tmpConnectionPoint);
-			this.m_BulkCopySinkCP = (UCOMIConnectionPoint) tmpConnectionPoint;
+			this.m_BulkCopySinkCP = tmpConnectionPoint;
 			this.m_aBulkCopySinkHelpers = new ArrayList();
 		}
 		public override event BulkCopySink_BatchImportedEventHandler BatchImported 
@@ -50,7 +50,7 @@ namespace SQLDMO
 					this.m_BulkCopySinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_BatchImportedDelegate = value;
-					this.m_aBulkCopySinkHelpers.Add((BulkCopySink_SinkHelper) tmpSinkHelper);
+					this.m_aBulkCopySinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 
@@ -95,7 +95,7 @@ namespace SQLDMO
 					this.m_BulkCopySinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_RowsCopiedDelegate = value;
-					this.m_aBulkCopySinkHelpers.Add((BulkCopySink_SinkHelper) tmpSinkHelper);
+					this.m_aBulkCopySinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 

@@ -21,7 +21,7 @@ namespace SQLDMO
             global::System.Runtime.InteropServices.UCOMIConnectionPoint cp = null;
             global::System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
 
-            global::System.Guid g = new global::System.Guid (new byte[] { 9, 16, 3, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213 });
+            global::System.Guid g = typeof(global::SQLDMO.ReplicationSink).GUID;
             // If the lookup throws, the field stays null and the next add retries.
             cpc.FindConnectionPoint(ref g, out cp);
             m_ReplicationSinkCP = cp;

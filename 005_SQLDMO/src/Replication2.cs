@@ -28,10 +28,10 @@ namespace SQLDMO
 		private void InitReplicationSink()
 		{
 			UCOMIConnectionPoint tmpConnectionPoint = null;
-			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer) this; 
-			Guid tmpGuid = new System.Guid(new byte[]{0x9,0x10,0x3,0x10,0x60,0xE2,0xCF,0x11,0xAE,0x68,0x0,0xAA,0x0,0x4A,0x34,0xD5});
+			UCOMIConnectionPointContainer cpc = this;
+			Guid tmpGuid = typeof(ReplicationSink).GUID;
 			cpc.FindConnectionPoint( ref tmpGuid, out tmpConnectionPoint);
-			this.m_ReplicationSinkCP = (UCOMIConnectionPoint) tmpConnectionPoint;
+			this.m_ReplicationSinkCP = tmpConnectionPoint;
 			this.m_aReplicationSinkHelpers = new ArrayList();
 		}
 		public override event ReplicationSink_PercentCompleteEventHandler PercentComplete 
@@ -50,7 +50,7 @@ namespace SQLDMO
 					this.m_ReplicationSinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_PercentCompleteDelegate = value;
-					this.m_aReplicationSinkHelpers.Add((ReplicationSink_SinkHelper) tmpSinkHelper);
+					this.m_aReplicationSinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 
@@ -95,7 +95,7 @@ namespace SQLDMO
 					this.m_ReplicationSinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_StatusMessageDelegate = value;
-					this.m_aReplicationSinkHelpers.Add((ReplicationSink_SinkHelper) tmpSinkHelper);
+					this.m_aReplicationSinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 

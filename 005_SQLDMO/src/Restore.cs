@@ -23,7 +23,7 @@ namespace SQLDMO
             global::System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
 
             // Identifies the outgoing event interface whose connection point is requested.
-            global::System.Guid g = new global::System.Guid (new byte[] { 6, 50, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213 });
+            global::System.Guid g = typeof(global::SQLDMO.RestoreSink).GUID;
             // A failing lookup surfaces as an exception, so the field stays null and the next add
             // tries again.
             cpc.FindConnectionPoint(ref g, out cp);

@@ -28,11 +28,11 @@ namespace SQLDMO
 		private void InitRestoreSink()
 		{
 			UCOMIConnectionPoint tmpConnectionPoint = null;
-			UCOMIConnectionPointContainer cpc = (UCOMIConnectionPointContainer) this; 
+			UCOMIConnectionPointContainer cpc = this;
 			// Identifies the outgoing interface whose connection point is looked up.
-			Guid tmpGuid = new System.Guid(new byte[]{0x6,0x32,0x2,0x10,0x60,0xE2,0xCF,0x11,0xAE,0x68,0x0,0xAA,0x0,0x4A,0x34,0xD5});
+			Guid tmpGuid = typeof(RestoreSink).GUID;
 			cpc.FindConnectionPoint( ref tmpGuid, out tmpConnectionPoint);
-			this.m_RestoreSinkCP = (UCOMIConnectionPoint) tmpConnectionPoint;
+			this.m_RestoreSinkCP = tmpConnectionPoint;
 			this.m_aRestoreSinkHelpers = new ArrayList();
 		}
 		public override event RestoreSink_CompleteEventHandler Complete 
@@ -52,7 +52,7 @@ namespace SQLDMO
 					// Unadvise needs this cookie later to detach exactly this helper.
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_CompleteDelegate = value;
-					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+					this.m_aRestoreSinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 
@@ -98,7 +98,7 @@ namespace SQLDMO
 					this.m_RestoreSinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_NextMediaDelegate = value;
-					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+					this.m_aRestoreSinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 
@@ -136,7 +136,7 @@ namespace SQLDMO
 					this.m_RestoreSinkCP.Advise(tmpSinkHelper, out tmpCookie);
 					tmpSinkHelper.m_dwCookie = tmpCookie;
 					tmpSinkHelper.m_PercentCompleteDelegate = value;
-					this.m_aRestoreSinkHelpers.Add((RestoreSink_SinkHelper) tmpSinkHelper);
+					this.m_aRestoreSinkHelpers.Add(tmpSinkHelper);
 				}
 			}
 			remove 

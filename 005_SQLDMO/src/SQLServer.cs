@@ -29,10 +29,10 @@ namespace SQLDMO
 		private void InitServerSink() 
 		{
 			System.Runtime.InteropServices.UCOMIConnectionPoint cp = null;
-			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = (System.Runtime.InteropServices.UCOMIConnectionPointContainer) this;
-			System.Guid tmpGuid = new System.Guid(new Byte[16] {9, 2, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213});
+			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
+			System.Guid tmpGuid = typeof(ServerSink).GUID;
 			cpc.FindConnectionPoint(ref tmpGuid, out cp);
-			m_ServerSinkCP = (System.Runtime.InteropServices.UCOMIConnectionPoint) cp;
+			m_ServerSinkCP = cp;
 			m_aServerSinkHelpers = new System.Collections.ArrayList();
 		}
 		public override void add_CommandSent(ServerSink_CommandSentEventHandler theEvent) 

@@ -22,7 +22,7 @@ namespace SQLDMO
             global::System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
 
             // Names the outgoing event interface to look up in the container.
-            global::System.Guid g = new global::System.Guid (new byte[] { 9, 2, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213 });
+            global::System.Guid g = typeof(global::SQLDMO.ServerSink).GUID;
             // A failed lookup throws and leaves the field null, and the next subscription repeats
             // it.
             cpc.FindConnectionPoint(ref g, out cp);

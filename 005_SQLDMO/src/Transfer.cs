@@ -26,10 +26,10 @@ namespace SQLDMO
 		private void InitTransferSink() 
 		{
 			System.Runtime.InteropServices.UCOMIConnectionPoint cp = null;
-			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = (System.Runtime.InteropServices.UCOMIConnectionPointContainer) this;
-			System.Guid tmpGuid = new System.Guid(new Byte[16] {9, 30, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213});
+			System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
+			System.Guid tmpGuid = typeof(TransferSink).GUID;
 			cpc.FindConnectionPoint(ref tmpGuid, out cp);
-			m_TransferSinkCP = (System.Runtime.InteropServices.UCOMIConnectionPoint) cp;
+			m_TransferSinkCP = cp;
 			m_aTransferSinkHelpers = new System.Collections.ArrayList();
 		}
 		public override void add_TransferPercentComplete(TransferSink_TransferPercentCompleteEventHandler theEvent) 

@@ -22,7 +22,7 @@ namespace SQLDMO
             global::System.Runtime.InteropServices.UCOMIConnectionPointContainer cpc = this;
 
             // Identifies the outgoing event interface requested from the container.
-            global::System.Guid g = new global::System.Guid (new byte[] { 9, 30, 2, 16, 96, 226, 207, 17, 174, 104, 0, 170, 0, 74, 52, 213 });
+            global::System.Guid g = typeof(global::SQLDMO.TransferSink).GUID;
             // A failing lookup throws, which leaves the field null so the next add retries.
             cpc.FindConnectionPoint(ref g, out cp);
             m_TransferSinkCP = cp;

@@ -18,27 +18,27 @@ namespace SQLDMO
             this.m_PercentCompleteDelegate = null;
         }
 
-        public void Complete(string b)
+        public void Complete(string Message)
         {
             if (this.m_CompleteDelegate != null)
             {
-                this.m_CompleteDelegate(b);
+                this.m_CompleteDelegate(Message);
             }
         }
 
-        public void NextMedia(string b)
+        public void NextMedia(string Message)
         {
             if (this.m_NextMediaDelegate != null)
             {
-                this.m_NextMediaDelegate(b);
+                this.m_NextMediaDelegate(Message);
             }
         }
 
-        public void PercentComplete(string b, int c)
+        public void PercentComplete(string Message, int Percent)
         {
             if (this.m_PercentCompleteDelegate != null)
             {
-                this.m_PercentCompleteDelegate(b, c);
+                this.m_PercentCompleteDelegate(Message, Percent);
             }
         }
     }

@@ -17,36 +17,36 @@ namespace SQLDMO {
         
         public int m_dwCookie;
         
-        public void CommandSent(string b) {
+        public void CommandSent(string SQLCommand) {
             if ((this.m_CommandSentDelegate != null)) {
-                this.m_CommandSentDelegate(b);
+                this.m_CommandSentDelegate(SQLCommand);
             }
         }
         
-        public void RemoteLoginFailed(int b, int c, int d, string e) {
+        public void RemoteLoginFailed(int Severity, int MessageNumber, int MessageState, string Message) {
             if ((this.m_RemoteLoginFailedDelegate != null)) {
-                this.m_RemoteLoginFailedDelegate(b, c, d, e);
+                this.m_RemoteLoginFailedDelegate(Severity, MessageNumber, MessageState, Message);
             }
         }
         
-        public bool ConnectionBroken(string b) {
+        public bool ConnectionBroken(string Message) {
             if ((this.m_ConnectionBrokenDelegate != null)) {
-                return this.m_ConnectionBrokenDelegate(b);
+                return this.m_ConnectionBrokenDelegate(Message);
             }
             else {
                 return false;
             }
         }
         
-        public void ServerMessage(int b, int c, int d, string e) {
+        public void ServerMessage(int Severity, int MessageNumber, int MessageState, string Message) {
             if ((this.m_ServerMessageDelegate != null)) {
-                this.m_ServerMessageDelegate(b, c, d, e);
+                this.m_ServerMessageDelegate(Severity, MessageNumber, MessageState, Message);
             }
         }
         
-        public bool QueryTimeout(string b) {
+        public bool QueryTimeout(string Message) {
             if ((this.m_QueryTimeoutDelegate != null)) {
-                return this.m_QueryTimeoutDelegate(b);
+                return this.m_QueryTimeoutDelegate(Message);
             }
             else {
                 return false;
@@ -72,15 +72,15 @@ namespace SQLDMO {
         
         public int m_dwCookie;
         
-        public void BatchImported(string b) {
+        public void BatchImported(string Message) {
             if ((this.m_BatchImportedDelegate != null)) {
-                this.m_BatchImportedDelegate(b);
+                this.m_BatchImportedDelegate(Message);
             }
         }
         
-        public void RowsCopied(string b, int c) {
+        public void RowsCopied(string Message, int Rows) {
             if ((this.m_RowsCopiedDelegate != null)) {
-                this.m_RowsCopiedDelegate(b, c);
+                this.m_RowsCopiedDelegate(Message, Rows);
             }
         }
         
@@ -104,27 +104,27 @@ namespace SQLDMO {
         
         public int m_dwCookie;
         
-        public void TransferPercentComplete(string b, int c) {
+        public void TransferPercentComplete(string Message, int Percent) {
             if ((this.m_TransferPercentCompleteDelegate != null)) {
-                this.m_TransferPercentCompleteDelegate(b, c);
+                this.m_TransferPercentCompleteDelegate(Message, Percent);
             }
         }
         
-        public void ScriptTransferPercentComplete(string b, int c) {
+        public void ScriptTransferPercentComplete(string Message, int Percent) {
             if ((this.m_ScriptTransferPercentCompleteDelegate != null)) {
-                this.m_ScriptTransferPercentCompleteDelegate(b, c);
+                this.m_ScriptTransferPercentCompleteDelegate(Message, Percent);
             }
         }
         
-        public void PercentCompleteAtStep(string b, int c) {
+        public void PercentCompleteAtStep(string Message, int Step) {
             if ((this.m_PercentCompleteAtStepDelegate != null)) {
-                this.m_PercentCompleteAtStepDelegate(b, c);
+                this.m_PercentCompleteAtStepDelegate(Message, Step);
             }
         }
         
-        public void StatusMessage(string b) {
+        public void StatusMessage(string Message) {
             if ((this.m_StatusMessageDelegate != null)) {
-                this.m_StatusMessageDelegate(b);
+                this.m_StatusMessageDelegate(Message);
             }
         }
         
@@ -148,21 +148,21 @@ namespace SQLDMO {
         
         public int m_dwCookie;
         
-        public void Complete(string b) {
+        public void Complete(string Message) {
             if ((this.m_CompleteDelegate != null)) {
-                this.m_CompleteDelegate(b);
+                this.m_CompleteDelegate(Message);
             }
         }
         
-        public void NextMedia(string b) {
+        public void NextMedia(string Message) {
             if ((this.m_NextMediaDelegate != null)) {
-                this.m_NextMediaDelegate(b);
+                this.m_NextMediaDelegate(Message);
             }
         }
         
-        public void PercentComplete(string b, int c) {
+        public void PercentComplete(string Message, int Percent) {
             if ((this.m_PercentCompleteDelegate != null)) {
-                this.m_PercentCompleteDelegate(b, c);
+                this.m_PercentCompleteDelegate(Message, Percent);
             }
         }
         

@@ -16,19 +16,19 @@ namespace SQLDMO
             this.m_StatusMessageDelegate = null;
         }
 
-        public void PercentComplete(string b, int c)
+        public void PercentComplete(string Message, int Percent)
         {
             if (this.m_PercentCompleteDelegate != null)
             {
-                this.m_PercentCompleteDelegate(b, c);
+                this.m_PercentCompleteDelegate(Message, Percent);
             }
         }
 
-        public void StatusMessage(string b)
+        public void StatusMessage(string Message)
         {
             if (this.m_StatusMessageDelegate != null)
             {
-                this.m_StatusMessageDelegate(b);
+                this.m_StatusMessageDelegate(Message);
             }
         }
     }

@@ -8,7 +8,7 @@ namespace SQLDMO
     using System.Collections;
     using System.Reflection;
 
-    [ComImport, Guid("10040506-E260-11CF-AE68-00AA004A34D5"), TypeLibType(0x10C0)]
+    [ComImport, Guid("10040506-E260-11CF-AE68-00AA004A34D5"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface AlertSystem : _IVSQLDMOStdObject
     {
         [DispId(1)]

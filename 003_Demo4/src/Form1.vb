@@ -63,7 +63,7 @@ Public Class Form1
     End Sub
 
     Private Sub objGetter_responseReceived(ByVal responseText As String) Handles objGetter.responseReceived
-        ' we'll get called on a separate thread manaed by the GoGetMyPage object.
+        ' we'll get called on a separate thread managed by the GoGetMyPage object.
         ' we'll use our Invoke method to transition back to the thread we live on
         ' for the next reason:
 
